@@ -228,7 +228,7 @@ Public Class Main
         If e.KeyCode = Keys.Enter Then Call lSingle_Click(lSingle, New EventArgs)
     End Sub
 
-    Private Sub SingleCheckThread(ByVal ea As String)
+    Private Sub SingleCheckThread(ByVal ea As Object)
         If Not startPath Like "*Debug" Then On Error Resume Next
         Dim style As MsgBoxStyle
         ' The result array is read at indexes 0 to 3: result, description, suggestion and
