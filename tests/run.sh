@@ -12,6 +12,6 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
 MONO_IOMAP=all mono "$runner/xunit.console.exe" "$top/tests/bin/Debug/net48/Tests.dll" -noshadow -parallel none | tee /tmp/dr-tests.log
 rc=${PIPESTATUS[0]}
 [ "${STAND_INS:-}" = running ] || bash "$top/stubs/stand-ins.sh" stop
-sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2 \3/p' /tmp/dr-tests.log | tail -1 |
-  { read total errors failed; echo "$(( ${total:-0} - ${failed:-0} - ${errors:-0} )) passed, $(( ${failed:-0} + ${errors:-0} )) failed"; }
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/dr-tests.log | tail -1 |
+  { read total errors failed skipped; echo "$(( ${total:-0} - ${failed:-0} - ${errors:-0} - ${skipped:-0} )) passed, $(( ${failed:-0} + ${errors:-0} )) failed"; }
 exit $rc
