@@ -72,7 +72,7 @@ Module SelfService
                 Shell("explorer ""http://www.obvinex.example/download.html""", AppWinStyle.NormalFocus)
             End If
         ElseIf Not silent Then
-            MsgBox("Dr Email Verifier " & running.ToString(3) & " is the latest version.", MsgBoxStyle.Information)
+            MsgBox("Dr Email Verifier " & running.ToString(2) & " (Build " & running.Build.ToString("000") & ") is the latest version.", MsgBoxStyle.Information)
         End If
     End Sub
 

@@ -234,7 +234,7 @@ Public Class JobTests
                    Ui.Expect(DialogResult.OK)
                    more(m.tsmiLatest)
                    Assert.Equal("Checking the latest version, please wait...", m.lProgress.Text)
-                   Assert.Equal("Dr Email Verifier 4.2.74 is the latest version.", Ui.Said(2))
+                   Assert.Equal("Dr Email Verifier 4.2 (Build 074) is the latest version.", Ui.Said(2))
                    more(m.tsmiSupport)
                    Assert.True(Ui.WaitFor(Function() IO.File.ReadAllText(Ui.Explorer).Length > 0))
                    Assert.Equal("http://www.obvinex.example/support.html", IO.File.ReadAllText(Ui.Explorer).Trim)
