@@ -218,7 +218,7 @@ Public Class Main
         If ea.Length < 1 Then Return
         WaitPrompt("Verifying " + ea + "...")
         ' The check runs off the UI thread; the form stays disabled from WaitPrompt until this
-        ' thread calls AfterPrompt.
+        ' thread has AfterPrompt run on the UI thread.
         Dim t As New Threading.Thread(AddressOf SingleCheckThread)
         t.Start(ea)
     End Sub
@@ -233,7 +233,7 @@ Public Class Main
         Dim style As MsgBoxStyle
         ' The result array is read at indexes 0 to 3: result, description, suggestion and
         ' interaction.
-        Dim res() As String = SelfService.CheckOne(ea) : AfterPrompt()
+        Dim res() As String = SelfService.CheckOne(ea) : Invoke(New MethodInvoker(AddressOf AfterPrompt))
         ' A result not listed here leaves style at 0, so the box shows no icon.
         Select Case res(0)
             Case "OK"

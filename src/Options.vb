@@ -262,7 +262,7 @@ ReInput:
         End If
 
         ' Delete is enabled only for user-defined entries; predefined servers cannot be removed.
-        lDelBS.Enabled = (lbBS.SelectedItem.ToString Like "* (User-defined)")
+        lDelBS.Enabled = (lbBS.SelectedItem IsNot Nothing AndAlso lbBS.SelectedItem.ToString Like "* (User-defined)")
 
     End Sub
 

@@ -61,6 +61,9 @@ Public Class JobTests
                    Ui.Raise(m, "lSingle_Click", m.lSingle)
                    Assert.True(m.Enabled)
                    m.tbEA.Text = "alice@good.test"
+                   ' The prompt is shown and hidden on the form's own thread, not on the check's.
+                   Dim threads As New List(Of Integer), record As EventHandler = Sub() threads.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+                   AddHandler m.lProgress.VisibleChanged, record
                    Ui.Expect(DialogResult.OK)
                    Ui.Raise(m, "tbEA_KeyUp", m.tbEA, New KeyEventArgs(Keys.Enter))
                    Assert.Equal("Verifying alice@good.test...", m.lProgress.Text)
@@ -70,6 +73,8 @@ Public Class JobTests
                    Assert.Contains("> RCPT TO:<alice@good.test>", Ui.Said(0))
                    Assert.Contains("< 250 Recipient OK", Ui.Said(0))
                    Assert.True(Ui.WaitFor(Function() m.Enabled AndAlso Not m.lProgress.Visible))
+                   RemoveHandler m.lProgress.VisibleChanged, record
+                   Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, threads.Distinct)
                End Sub)
     End Sub
 
