@@ -106,7 +106,7 @@ Public Class Main
                 Do
                     ' Cancel or blank input ends registration with nothing saved. Any other input
                     ' is asked for again until VerifyKey accepts it.
-                    key = "" : key = InputBox("If you have purchased a license, please input or paste the license key EXACTLY as shown in the license email.").Trim
+                    key = InputBox("If you have purchased a license, please input or paste the license key EXACTLY as shown in the license email.").Trim
                     If key.Length < 1 Then Return
                     If Not SelfService.VerifyKey(key, licenseType) Then
                         MsgBox("Please input the correct license key.", MsgBoxStyle.Exclamation)
@@ -142,7 +142,7 @@ Public Class Main
         End Select
     End Sub
 
-    Private Sub cmsHelp_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsMore.ItemClicked
+    Private Sub cmsMore_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsMore.ItemClicked
         If Not startPath Like "*Debug" Then On Error Resume Next
         cmsMore.Visible = False
         Select Case e.ClickedItem.Name

@@ -223,7 +223,7 @@ Public Class JobTests
     Public Sub MoreMenuSupportSamplesReportAndLatestVersion()
         Ui.Run(Sub()
                    Dim m As Main = MainForm()
-                   Dim more = Sub(item As ToolStripItem) Ui.Raise(m, "cmsHelp_ItemClicked", m.cmsMore, New ToolStripItemClickedEventArgs(item))
+                   Dim more = Sub(item As ToolStripItem) Ui.Raise(m, "cmsMore_ItemClicked", m.cmsMore, New ToolStripItemClickedEventArgs(item))
                    Ui.Expect(Function(f As Form, s As String) As Boolean
                                  Dim ie As ImportExamples = TryCast(f, ImportExamples)
                                  If ie IsNot Nothing AndAlso Not ie.bCancel.Visible AndAlso ie.bOK.Text = "Close" Then ie.bOK.PerformClick()
