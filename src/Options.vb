@@ -28,7 +28,7 @@ Public Class Options
         Dim dr As SQLite.SQLiteDataReader
         Dim s As String
         Dim lvi As ListViewItem
-        Dim ss As String, i As Integer, j As Integer, jj As Integer
+        Dim col As String, i As Integer, j As Integer, jj As Integer
 
         lbBS.Items.Clear()
 
@@ -36,10 +36,10 @@ Public Class Options
         With dr
             If .HasRows Then
                 Do While .Read
-                    If (.GetValue(1)).ToString = "Y" Then
-                        lbBS.Items.Add((.GetValue(0)).ToString & " (Predefined)")
+                    If .GetValue(1).ToString = "Y" Then
+                        lbBS.Items.Add(.GetValue(0).ToString & " (Predefined)")
                     Else
-                        lbBS.Items.Add((.GetValue(0)).ToString & " (User-defined)")
+                        lbBS.Items.Add(.GetValue(0).ToString & " (User-defined)")
                     End If
                 Loop
             End If
@@ -73,9 +73,9 @@ Public Class Options
             clbCols.SetItemChecked(j, False)
         Next
 
-        For Each ss In cols
+        For Each col In cols
             For jj = 0 To 5
-                If ss = clbCols.Items(jj).ToString Then
+                If col = clbCols.Items(jj).ToString Then
                     clbCols.SetItemChecked(jj, True)
                     Exit For
                 End If
@@ -170,7 +170,7 @@ Public Class Options
         ' Reloads the saved values into the shared settings read by the rest of the program.
         SelfService.ReadSettings()
 
-        MsgBox("Your settings were saved successfully.", MsgBoxStyle.Information, Nothing)
+        MsgBox("Your settings were saved successfully.", MsgBoxStyle.Information)
 
         Me.Close()
 
@@ -211,31 +211,31 @@ Public Class Options
             On Error Resume Next
         End If
 
-        Dim ss As String = String.Empty
+        Dim server As String = String.Empty
 
         Do
 ReInput:
             ' The previous entry is offered as the default when re-prompting. Cancel returns an
             ' empty string, which exits.
-            ss = InputBox("Please input a new unsupported email server (* is the wildcard):", , ss).ToLower.Trim
-            If ss.Length < 1 Then
+            server = InputBox("Please input a new unsupported email server (* is the wildcard):", , server).ToLower.Trim
+            If server.Length < 1 Then
                 Exit Sub
-            ElseIf Not TMailMessage.CheckEmailAddress("test@" & ss.Replace("*", "com")) Then
-                MsgBox(ss & " is an invalid email server, please input another (do not include the @ character).", MsgBoxStyle.Information)
+            ElseIf Not TMailMessage.CheckEmailAddress("test@" & server.Replace("*", "com")) Then
+                MsgBox(server & " is an invalid email server, please input another (do not include the @ character).", MsgBoxStyle.Information)
                 GoTo ReInput
-            ElseIf (Declarer.ss.Count("badservers", "LOWER(servers) = '" & ss.Replace("'", "''") & "'")) > 0 Then
-                MsgBox(ss & " already exists, please input another.", MsgBoxStyle.Information)
+            ElseIf Declarer.ss.Count("badservers", "LOWER(servers) = '" & server.Replace("'", "''") & "'") > 0 Then
+                MsgBox(server & " already exists, please input another.", MsgBoxStyle.Information)
                 GoTo ReInput
             Else
                 Exit Do
             End If
         Loop
 
-        Declarer.ss.Modify("INSERT INTO badservers(servers, predefined) SELECT '" & ss.Replace("'", "''") & "', 'N'")
+        Declarer.ss.Modify("INSERT INTO badservers(servers, predefined) SELECT '" & server.Replace("'", "''") & "', 'N'")
         ' The " (User-defined)" suffix is what the enable and delete logic parse, so it must match
         ' their text exactly.
-        lbBS.Items.Add(ss & " (User-defined)")
-        servers.Add(ss)
+        lbBS.Items.Add(server & " (User-defined)")
+        servers.Add(server)
 
     End Sub
 
@@ -276,9 +276,9 @@ ReInput:
         If lbBS.SelectedItem Is Nothing Then Exit Sub
 
         ' Lowercased, so the suffixes are tested in lower case below.
-        Dim ss As String = lbBS.SelectedItem.ToString.ToLower
+        Dim entry As String = lbBS.SelectedItem.ToString.ToLower
 
-        If ss Like "* (predefined)" Then
+        If entry Like "* (predefined)" Then
             MsgBox("Cannot delete the predefined server.", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -290,9 +290,9 @@ ReInput:
             ' Stripping the suffix leaves the bare server, e.g. "mail.example.com (user-defined)"
             ' gives "mail.example.com". The row, the list entry and the in-memory server set are
             ' all removed.
-            Declarer.ss.Modify("DELETE FROM badservers WHERE LOWER(servers) = '" & Split(ss.Replace("'", "''"), " (user-defined)")(0).Trim & "'")
+            Declarer.ss.Modify("DELETE FROM badservers WHERE LOWER(servers) = '" & Split(entry.Replace("'", "''"), " (user-defined)")(0).Trim & "'")
             lbBS.Items.RemoveAt(lbBS.SelectedIndex)
-            servers.Remove(Split(ss, " (user-defined)")(0).Trim)
+            servers.Remove(Split(entry, " (user-defined)")(0).Trim)
 
             If lbBS.Items.Count > 0 Then
                 lbBS.SelectedIndex = 0
