@@ -21,7 +21,7 @@ Public Class About
     Private Sub Pictures_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbProdLogo.Click
         If Not startPath Like "*Debug" Then On Error Resume Next
         ' Quotes keep the address one argument to explorer.
-        Shell("explorer" & " """ & "http://www.product-home.example/" & """", vbNormalFocus)
+        Shell("explorer ""http://www.product-home.example/""", vbNormalFocus)
     End Sub
 
 
